@@ -3,7 +3,7 @@ Public Class Main
     Public tw As New TwitterAPI
     Public twOAuthToken As String = ""
     Public twOAuthTokenSecret As String = ""
-    Private settingsFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Main).Assembly.Location), "DiffuseTweet.txt")
+    Private settingsFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DiffuseTweet.txt")
 
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fileLoad()
@@ -17,6 +17,8 @@ Public Class Main
     End Sub
 
     Public Sub fileLoad()
+        twOAuthToken = ""
+        twOAuthTokenSecret = ""
         If IO.File.Exists(settingsFile) Then
             Dim lines() As String = IO.File.ReadAllLines(settingsFile)
             twOAuthToken = lines(0)
