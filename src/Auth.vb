@@ -1,10 +1,10 @@
 Public Class Auth
 
-    Private Sub btnOAuth_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOAuth.Click
+    Private Sub btnOAuth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOAuth.Click
         Call System.Diagnostics.Process.Start(Main.tw.GetAuthorizationLink("YOUR_CONSUMER_KEY", "YOUR_CONSUMER_SECRET"))
     End Sub
 
-    Private Sub btnRegist_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegist.Click
+    Private Sub btnRegist_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegist.Click
         If Main.tw.ValidatePIN(txtPIN.Text) = True Then
             ' Copy both tokens before fileSave so the new pair gets saved.
             Main.twOAuthToken = My.Forms.Main.tw.OAuth_Token
